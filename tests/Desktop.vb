@@ -19,18 +19,22 @@ Module Desktop
         Return Output.Trim()
     End Function
 
-    ' Waits for a shown window of that exact title and clicks it at (X, Y) of the window.
-    Sub ClickWindow(ByVal Title As String, ByVal X As Integer, ByVal Y As Integer)
+    ' Waits for a shown window of that exact title, and returns its id once it can take input.
+    Function WaitForWindow(ByVal Title As String) As String
         Dim Window As String = Xdotool("search --sync --onlyvisible --limit 1 --name ""^" & Title & "$""")
         Assert.NotEqual("", Window)
         Threading.Thread.Sleep(500)
-        Xdotool("mousemove --window " & Window & " " & X & " " & Y & " click 1")
+        Return Window
+    End Function
+
+    ' Waits for a shown window of that exact title and clicks it at (X, Y) of the window.
+    Sub ClickWindow(ByVal Title As String, ByVal X As Integer, ByVal Y As Integer)
+        Xdotool("mousemove --window " & WaitForWindow(Title) & " " & X & " " & Y & " click 1")
     End Sub
 
     ' Waits for a message box, whose title is the program's, and answers OK.
     Sub AnswerMessageBox()
-        Assert.NotEqual("", Xdotool("search --sync --onlyvisible --limit 1 --name ""^RenteDex$"""))
-        Threading.Thread.Sleep(500)
+        WaitForWindow("RenteDex")
         Xdotool("key Return")
     End Sub
 End Module

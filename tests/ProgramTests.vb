@@ -65,7 +65,7 @@ Public Class ProgramTests
     Private Function OpenMylist(ByVal ListRows() As String) As Process
         File.WriteAllLines(ListFile, ListRows)
         Dim Program As Process = StartProgram("RenteDex.exe", "Mylist")
-        Assert.NotEqual("", Xdotool("search --sync --onlyvisible --limit 1 --name ""^Mylist$"""))
+        WaitForWindow("Mylist")
         File.WriteAllText(ListFile, "stale")
         Return Program
     End Function
