@@ -22,32 +22,37 @@ Public Class Form_LiveVid
     Public Sub ftp_VidCams()
         'Web Request
 
-        Dim reader As StreamReader
+        Dim reader As StreamReader = Nothing
         Dim Dat As String
         Dim wc As WebClient = New WebClient()
-        reader = New StreamReader(wc.OpenRead(gVCamList))
-        ComboBox_Cameras.Items.Clear()
-        VCam = 0
-        Dat = reader.ReadToEnd
-        ' Each "~"-separated piece is "name,url"; text after a second comma is ignored.
-        Dim tilde() As String = Dat.Split("~")
-        ReDim VCam_Name(UBound(tilde))
-        ReDim VCam_Loc(UBound(tilde))
-        VCam_Max = 0
-        For VCam = 0 To UBound(tilde)
-            Dim comma() As String
-            comma = tilde(VCam).Split(",")
-            ' Pieces without a comma, such as an empty one after a trailing "~", are skipped, so
-            ' VCam_Max counts only kept cameras and combo index i matches VCam_Loc(i).
-            If comma.Length < 2 Then Continue For
-            VCam_Name(VCam_Max) = comma(0)
-            VCam_Loc(VCam_Max) = comma(1)
-            ComboBox_Cameras.Items.Add(VCam_Name(VCam_Max))
-            VCam_Max += 1
-        Next
-        reader.Close()
-        reader.Dispose()
-        wc.Dispose()
+        Try
+            reader = New StreamReader(wc.OpenRead(gVCamList))
+            ComboBox_Cameras.Items.Clear()
+            VCam = 0
+            Dat = reader.ReadToEnd
+            ' Each "~"-separated piece is "name,url"; text after a second comma is ignored.
+            Dim tilde() As String = Dat.Split("~")
+            ReDim VCam_Name(UBound(tilde))
+            ReDim VCam_Loc(UBound(tilde))
+            VCam_Max = 0
+            For VCam = 0 To UBound(tilde)
+                Dim comma() As String
+                comma = tilde(VCam).Split(",")
+                ' Pieces without a comma, such as an empty one after a trailing "~", are skipped, so
+                ' VCam_Max counts only kept cameras and combo index i matches VCam_Loc(i).
+                If comma.Length < 2 Then Continue For
+                VCam_Name(VCam_Max) = comma(0)
+                VCam_Loc(VCam_Max) = comma(1)
+                ComboBox_Cameras.Items.Add(VCam_Name(VCam_Max))
+                VCam_Max += 1
+            Next
+        Finally
+            If reader IsNot Nothing Then
+                reader.Close()
+                reader.Dispose()
+            End If
+            wc.Dispose()
+        End Try
 
 
     End Sub

@@ -80,4 +80,11 @@ Public Class RadioTests
         Radio.Button_MusicHomePage.PerformClick()
         Assert.True(Radio.Visible)
     End Sub
+
+    <Fact>
+    Sub PopUpWindow_IsCancelled()
+        Dim PopUp As New ComponentModel.CancelEventArgs
+        GetType(WebBrowser).GetMethod("OnNewWindow", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Radio.WebBrowser1, {PopUp})
+        Assert.True(PopUp.Cancel)
+    End Sub
 End Class
