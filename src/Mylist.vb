@@ -14,7 +14,7 @@ Public Class Mylist
 
     Private Sub Button_Save_Click(sender As Object, e As EventArgs) Handles Button_Save.Click
         Dim Str As String = ""
-        Dim Char6 As String
+        Dim Prefix As String
         Dim Row_Cnt As Integer = 0
         'VERIFY DATA
         For Each Row As DataGridViewRow In DataGridView1.Rows
@@ -26,10 +26,10 @@ Public Class Mylist
                     ' set in Mylist_Load.
                     If c.ColumnIndex = 1 Then
                         Str = c.Value.ToString
-                        Char6 = UCase(Mid(Str, 1, 4))
+                        Prefix = UCase(Mid(Str, 1, 4))
                         ' Only the first four letters are compared, ignoring case, so "https" also
                         ' passes.
-                        If Char6 = "HTTP" Then
+                        If Prefix = "HTTP" Then
                         Else
                             MsgBox("Requires 'http' See Row:" & Row_Cnt)
                             Exit Sub
