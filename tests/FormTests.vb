@@ -1,6 +1,6 @@
 Imports System.Net
 
-' Jobs 6 and 7: the live-camera list, read through the stand-in web server as the program's proxy.
+' The live-camera list, read through the stand-in web server as the program's proxy.
 Public Class LiveVidTests
     Implements IDisposable
     ReadOnly Server As Process
@@ -44,7 +44,7 @@ Public Class LiveVidTests
     End Sub
 End Class
 
-' Jobs 8 to 11: the radio, with the RunDll32 stand-in on PATH. Mono's browser loads no page here.
+' The radio, with the RunDll32 stand-in on PATH. Mono's browser loads no page here.
 Public Class RadioTests
     Implements IDisposable
     ReadOnly Radio As New Form_Radio

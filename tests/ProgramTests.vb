@@ -1,4 +1,4 @@
-' Jobs 1 to 5: the start, the status popup and the user's own webcam list.
+' The start, the status popup and the user's own webcam list.
 Public Class ProgramTests
     ReadOnly Rows() As String = {"Cam One,http://a.example/one.jpg", "Cam Two,HTTPS://b.example/two.JPG"}
 
